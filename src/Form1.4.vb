@@ -196,15 +196,14 @@ Partial Public Class Form1
                         Case Me.繁忙禁发.Items(1)
                             write_Buffer(8) = (write_Buffer(8) And &HFE) Or &H1
                     End Select
-                    ' Offset and bandwidth are read from the row in Channel_count_show, not from
-                    ' IntNum. That field decides which row these two bits come from.
-                    Select Case 信道表DataGridView.Item("Freq Offset", Me.Channel_count_show).Value
+                    ' Offset and bandwidth come from the same row, IntNum, as the busy bit.
+                    Select Case 信道表DataGridView.Item("Freq Offset", IntNum).Value
                         Case Me.频率偏移.Items(0)
                             write_Buffer(8) = (write_Buffer(8) And &HFD) Or &H0
                         Case Me.频率偏移.Items(1)
                             write_Buffer(8) = (write_Buffer(8) And &HFD) Or &H2
                     End Select
-                    Select Case 信道表DataGridView.Item("W/N", Me.Channel_count_show).Value
+                    Select Case 信道表DataGridView.Item("W/N", IntNum).Value
                         Case Me.宽窄.Items(0)
                             write_Buffer(8) = (write_Buffer(8) And &HFB) Or &H0
                         Case Me.宽窄.Items(1)
