@@ -4,7 +4,7 @@
 ' of 256) in a file named after the port in the current directory; with no file it is a blank
 ' radio. Each Write is one frame, and its answer is handed back through DataReceived, raised on
 ' one background thread, one answer at a time. The radio gives its identity once for each
-' session that the opening frame starts.
+' session that the opening frame starts; a later 0x02 in that session gets no answer.
 Imports System.Collections.Concurrent
 Imports System.ComponentModel
 Imports System.Threading

@@ -21,7 +21,7 @@ Public Class MainWindowTests
         Return {f.发射限时ComboBox.Text, f.静噪级别ComboBox.Text, f.开机提示音ComboBox.Text, f.省电功能ComboBox.Text}
     End Function
 
-    Private Shared ReadOnly Empty As String() = {"", "", "", "", "", "", ""}
+    Friend Shared ReadOnly Empty As String() = {"", "", "", "", "", "", ""}
 
     <Fact>
     Public Sub StartOpensTheLaidOutWindow()

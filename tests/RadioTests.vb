@@ -54,7 +54,7 @@ Public Class RadioTests
         Ui.Run(Sub()
                    For i As Integer = 0 To 15
                        Dim index As Integer = Array.IndexOf(RowIndexes, i)
-                       Assert.Equal(If(index < 0, {"", "", "", "", "", "", ""}, Rows(index)), MainWindowTests.Row(f, i))
+                       Assert.Equal(If(index < 0, MainWindowTests.Empty, Rows(index)), MainWindowTests.Row(f, i))
                    Next
                    Assert.Equal(RadioOptions, MainWindowTests.Options(f))
                End Sub)

@@ -108,7 +108,13 @@ Public Class Ui
     Private Shared Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
         Dim reply As Action(Of Form) = Nothing
         If Not Answers.TryPeek(reply) Then Return
-        For Each d As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+        Dim forms As Form()
+        Try
+            forms = Application.OpenForms.Cast(Of Form)().ToArray()
+        Catch ex As InvalidOperationException
+            Return ' a dialog opened on another thread meanwhile: the next tick looks again
+        End Try
+        For Each d As Form In forms
             If d Is answered OrElse Not d.Visible OrElse TypeOf d Is Form1 Then Continue For
             Answers.TryDequeue(reply)
             answered = d
