@@ -305,13 +305,13 @@ Partial Public Class Form1
                                     Channel_Fkong_bj = True
                                 Else
                                     Channel_Fkong_bj = False
-                                    Channel_f_show(Rsr232_buffe, Channel_count)
+                                    Me.Invoke(New Action(Of Object, Object)(AddressOf Channel_f_show), Rsr232_buffe, Channel_count)
                                 End If
                             Else
                                 Channel_count = Rsr232_buffe(1) * CInt(16) + (Rsr232_buffe(2) - 8) / CInt(16)
 
                                 If Channel_Fkong_bj = False Then
-                                    Channle_f_option_show(Rsr232_buffe, Channel_count)
+                                    Me.Invoke(New Action(Of Object, Object)(AddressOf Channle_f_option_show), Rsr232_buffe, Channel_count)
                                 End If
                             End If
                         End If

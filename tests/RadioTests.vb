@@ -48,8 +48,11 @@ Public Class RadioTests
     <Fact>
     Public Sub ReadShowsTheRadiosChannelsAndOptions()
         Dim f As Form1 = Ui.Open()
+        Dim offThread As Boolean = False
+        AddHandler f.信道表DataGridView.CellValueChanged, Sub() offThread = offThread OrElse f.信道表DataGridView.InvokeRequired
         File.WriteAllBytes("COM1", Radio())
         Assert.True(Transfer(f, f.从对讲机读取数据RToolStripMenuItem) > 0)
+        Assert.False(offThread)
         Assert.Equal({"Read operation to determine the frequency", "Read frequency data transfer over."}, Ui.Messages)
         Ui.Run(Sub()
                    For i As Integer = 0 To 15
