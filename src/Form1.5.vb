@@ -419,7 +419,8 @@ Partial Public Class Form1
         Min_Freq_Text_size = CInt(最小频点TextBox.Text + "00000")
         Dim StrO As String ' 声明一个变量StrO
         Dim D As Double
-        D = CDbl(信道表DataGridView.Item(Rx_or_Tx_freq, Kj_add_Rx).Value)
+        ' Text that is no number, such as "1.2.3", reads as 0 and is marked invalid below.
+        Double.TryParse(CStr(信道表DataGridView.Item(Rx_or_Tx_freq, Kj_add_Rx).Value), D)
 
 
         StrO = Format(D, "0.00000").ToString ' 格式化变量D的值，保留五位小数
