@@ -376,8 +376,8 @@ Partial Public Class Form1
                     Sub_Channel_reset("Clear Channel first")
                 End If
             Else '如果发射频率是存在的
-                ' When a transmit frequency is present, only that value is checked. An invalid one
-                ' is blanked and the receive frequency is kept.
+                ' When a transmit frequency is present, it is checked here. An invalid one is
+                ' blanked; the receive frequency is checked below.
                 Input_Freq_culi("Tx-Freq")
                 If (True = Channel_freq_true) Then
                 Else
@@ -389,6 +389,10 @@ Partial Public Class Form1
             If "" <> 信道表DataGridView.Item("Rx-Freq", kj_add_Rx).Value Then
                 '把表格里面单元格里的频率值，再处理一次，中间，为空时，表格会出现一次界面切换，相当于2次数值处理，所以频率为空时不处理
                 Input_Freq_culi("Rx-Freq")
+                If False = Channel_freq_true And 0 = 信道表DataGridView.CurrentCell.ColumnIndex Then
+                    MsgBox("In the receiving frequency and transmitting frequency enter multiple 5K and 6.25K, and between the maximum and minimum")
+                    Sub_Channel_reset("Clear Channel first")
+                End If
             End If
 
             ' Column 2 is the decode column. Its value is mirrored into QTDQT解码1 so both tone

@@ -96,10 +96,13 @@ Public Class MainWindowTests
                    Edit(f, "Tx-Freq", 0, "335")
                    Edit(f, "QTDQT解码", 0, "D023N")
                    Assert.Equal({"D023N", "D023N"}, Row(f, 0).Skip(2).Take(2))
+                   Edit(f, "Rx-Freq", 0, "400")
+                   Assert.Equal(Empty, Row(f, 0))
+                   Edit(f, "Rx-Freq", 0, "330")
                    Edit(f, "Rx-Freq", 0, "")
                    Assert.Equal(Empty, Row(f, 0))
                End Sub)
-        Assert.Single(Ui.Messages)
+        Assert.Equal(2, Ui.Messages.Count)
     End Sub
 
     <Fact>
