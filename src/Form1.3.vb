@@ -125,9 +125,10 @@ Partial Public Class Form1
 
     Public Sub Rsr232_Write()
         Dim txData As [Byte]()
-        ' These 8 bytes open the exchange. The radio's 0x06 answer is handled in state 0 of
-        ' SerialPort1_DataReceived.
+        ' These 8 bytes open the exchange, after any bytes a cancelled one left are dropped. The
+        ' radio's 0x06 answer is handled in state 0 of SerialPort1_DataReceived.
         txData = New [Byte](7) {&H2, &H50, &H52, &H4F, &H47, &H52, &H41, &H4D}  '发送下载软件,以确定是否需要下载
+        SerialPort1.DiscardInBuffer()
         SerialPort1.Write(txData, 0, 8)
 
     End Sub

@@ -104,6 +104,12 @@ Namespace Global.System.IO.Ports
             If answer IsNot Nothing Then answers.Add(answer)
         End Sub
 
+        Public Sub DiscardInBuffer()
+            SyncLock received
+                received.Clear()
+            End SyncLock
+        End Sub
+
         Public Function Read(ByVal buffer As Byte(), ByVal offset As Integer, ByVal count As Integer) As Integer
             SyncLock received
                 If DiscardNull Then received.RemoveAll(Function(b) b = 0)

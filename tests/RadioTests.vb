@@ -109,7 +109,7 @@ Public Class RadioTests
     End Sub
 
     <Fact>
-    Public Sub CancelDuringATransferStopsItAndEnablesTheButtons()
+    Public Sub CancelDuringATransferStopsItAndEnablesTheButtonsAndTheNextTransferRuns()
         Dim f As Form1 = Ui.Open()
         File.Delete("COM1")
         Ui.Answers.Enqueue(Ui.Press("Yes"))
@@ -125,6 +125,17 @@ Public Class RadioTests
         Thread.Sleep(1500)
         Assert.Equal(stopped, File.GetLastWriteTimeUtc("COM1"))
         Assert.Equal("Do you want to cancel the read and write Frequency?", Ui.Messages.Last())
+
+        Ui.Answers.Enqueue(Ui.Press("Yes"))
+        Ui.Run(Sub() f.读频Button.PerformClick())
+        Ui.WaitFor(Function() f.ProgressBar1.Value > 10)
+        Ui.Answers.Enqueue(Ui.Press("Yes"))
+        Ui.Run(Sub() f.取消Button.PerformClick())
+        ' The answer to a request sent just before the cancel arrives after it.
+        Ui.Run(Sub() f.SerialPort1.Write(New Byte() {&H52, 0, &H10, 8}, 0, 4))
+        Thread.Sleep(500)
+        Transfer(f, f.从对讲机读取数据RToolStripMenuItem)
+        Assert.Equal("Read frequency data transfer over.", Ui.Messages.Last())
     End Sub
 
 End Class
