@@ -20,6 +20,7 @@ Partial Public Class Form1
         Dim dr As System.Drawing.Brush = New System.Drawing.SolidBrush(Me.信道表DataGridView.RowHeadersDefaultCellStyle.ForeColor)
         ' Draws the 1-based row number into the row header, 12 and 5 pixels from the row's corner.
         e.Graphics.DrawString((e.RowIndex + 1).ToString(), Me.信道表DataGridView.DefaultCellStyle.Font, dr, e.RowBounds.Location.X + 12, e.RowBounds.Location.Y + 5)
+        dr.Dispose()
     End Sub
 
     Private Sub 读频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 读频Button.Click

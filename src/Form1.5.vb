@@ -46,18 +46,18 @@ Partial Public Class Form1
         Dim i As Integer
         ' Reads the lines back in the same row order and with the same empty-row test used when
         ' they were written.
-        Dim sR As New StreamReader("MM")
-        i = 0
-        For i = 0 To 15
-            If 信道表DataGridView.Item("Rx-Freq", i).Value <> "" Then
-                信道表DataGridView.Item("Busy", i).Value = 繁忙禁发.Items(sR.ReadLine)
-                信道表DataGridView.Item("W/N", i).Value = 宽窄.Items(sR.ReadLine)
-                信道表DataGridView.Item("Freq Offset", i).Value = 频率偏移.Items(sR.ReadLine)
-            End If
+        Using sR As New StreamReader("MM")
+            i = 0
+            For i = 0 To 15
+                If 信道表DataGridView.Item("Rx-Freq", i).Value <> "" Then
+                    信道表DataGridView.Item("Busy", i).Value = 繁忙禁发.Items(sR.ReadLine)
+                    信道表DataGridView.Item("W/N", i).Value = 宽窄.Items(sR.ReadLine)
+                    信道表DataGridView.Item("Freq Offset", i).Value = 频率偏移.Items(sR.ReadLine)
+                End If
 
-        Next
+            Next
 
-        sR.Close()
+        End Using
         信道表DataGridView.EndEdit()
 
     End Sub
@@ -186,7 +186,7 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         SaveFileDialog1.Title = "Save"
-        另存为AToolStripMenuItem_Click(sender, e)
+        保存SToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub ToolStripButton10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
@@ -477,6 +477,7 @@ Partial Public Class Form1
             Dim tbBox As New DataGridViewTextBoxEditingControl
             tbBox = CType(e.Control, DataGridViewTextBoxEditingControl)
             tbBox = e.Control
+            RemoveHandler tbBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler tbBox.KeyPress, AddressOf Cells_KeyPress
         End If
     End Sub
