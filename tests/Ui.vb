@@ -23,8 +23,15 @@ Public Class Ui
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(
             Sub()
-                anchor = New Control()
-                Dim handle As IntPtr = anchor.Handle
+                Try
+                    anchor = New Control()
+                    Dim handle As IntPtr = anchor.Handle
+                Catch ex As TypeInitializationException ' now and then Mono's first XOpenDisplay fails
+                    anchor = Nothing
+                    failure = ex
+                    ready.Set()
+                    Return
+                End Try
                 Dim timer As New Windows.Forms.Timer With {.Interval = 50}
                 AddHandler timer.Tick, AddressOf Answer
                 timer.Start()
@@ -35,6 +42,7 @@ Public Class Ui
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         ready.WaitOne()
+        If anchor Is Nothing Then Throw New Exception("The UI thread could not open the display", failure)
     End Sub
 
     ''' <summary>Runs the work on the UI thread; it fails when a dialog it opens stays unanswered.</summary>
