@@ -54,6 +54,11 @@ Public Class RadioTests
         Assert.True(Transfer(f, f.从对讲机读取数据RToolStripMenuItem) > 0)
         Assert.False(offThread)
         Assert.Equal({"Read operation to determine the frequency", "Read frequency data transfer over."}, Ui.Messages)
+        ShowsTheRadio(f)
+    End Sub
+
+    ''' <summary>The table holds the radio's channels 1, 2 and 16 and no others, and the options are the radio's.</summary>
+    Private Shared Sub ShowsTheRadio(ByVal f As Form1)
         Ui.Run(Sub()
                    For i As Integer = 0 To 15
                        Dim index As Integer = Array.IndexOf(RowIndexes, i)
@@ -84,12 +89,7 @@ Public Class RadioTests
 
         Ui.Run(Sub() f.新建ToolStripMenuItem1.PerformClick())
         Transfer(f, f.ToolStripButton10)
-        Ui.Run(Sub()
-                   For r As Integer = 0 To 2
-                       Assert.Equal(Rows(r), MainWindowTests.Row(f, RowIndexes(r)))
-                   Next
-                   Assert.Equal(RadioOptions, MainWindowTests.Options(f))
-               End Sub)
+        ShowsTheRadio(f)
     End Sub
 
     <Fact>
