@@ -836,7 +836,7 @@ Partial Class Form1
         Me.StatusStrip1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        ldr.a.load_resources(Me)
+        Resource_loader.load_resources(Me)
 
     End Sub
 

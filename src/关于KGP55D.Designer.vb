@@ -92,7 +92,7 @@ Partial Class 关于KGP55D
         Me.ResumeLayout(False)
 
         '  以下是语言切换所需代码：
-        ldr.a.load_resources(Me)
+        Resource_loader.load_resources(Me)
 
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label

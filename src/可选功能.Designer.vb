@@ -155,7 +155,7 @@ Partial Class 可选功能
         Me.ResumeLayout(False)
 
         '  以下是语言切换所需代码：
-        ldr.a.load_resources(Me)
+        Resource_loader.load_resources(Me)
 
     End Sub
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
