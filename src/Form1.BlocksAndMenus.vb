@@ -74,7 +74,7 @@ Partial Public Class Form1
         End Select
     End Sub
     Public Sub Rsr232_Write(ByVal Write_com As String, ByVal RSR232_PAGE_ADD As Byte, ByVal RSR232_ADD As Byte)
-        Dim IntNum As Integer
+        Dim Channel_row As Integer
         Dim write_Buffer(11) As Byte
         ' Frame layout: &H57, page, address, then a count of 8, followed by 8 data bytes.
         write_Buffer(0) = &H57
@@ -87,10 +87,10 @@ Partial Public Class Form1
                 ' and the frequency half starts at offset 0 of each record. For example, page 0 at
                 ' &H10 gives row 0, and page 1 at &H00 gives row 15. "/" is floating-point
                 ' division, and the result is rounded when it is stored in the Integer.
-                IntNum = RSR232_PAGE_ADD * 16 + RSR232_ADD / 16 - 1
+                Channel_row = RSR232_PAGE_ADD * 16 + RSR232_ADD / 16 - 1
                 ' An empty Rx cell marks the channel unused. The whole 8-byte half is then sent as
                 ' &HFF, and any other cells in the row are ignored.
-                If "" = 信道表DataGridView.Item("Rx-Freq", IntNum).Value Then
+                If "" = 信道表DataGridView.Item("Rx-Freq", Channel_row).Value Then
                     write_Buffer(4) = &HFF
                     write_Buffer(5) = &HFF
                     write_Buffer(6) = &HFF
@@ -105,14 +105,14 @@ Partial Public Class Form1
                     ' is read as hex so that a decimal digit becomes one nibble. For example,
                     ' "438.50000" gives bytes 4 to 7 as 00 00 85 43. Tx fills bytes 8 to 11 in the
                     ' same way.
-                    write_Buffer(7) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", IntNum).Value.ToString.Substring(0, 2))
-                    write_Buffer(6) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", IntNum).Value.ToString.Substring(2, 1) & Me.信道表DataGridView.Item("Rx-Freq", IntNum).Value.ToString.Substring(4, 1))
-                    write_Buffer(5) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", IntNum).Value.ToString.Substring(5, 2))
-                    write_Buffer(4) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", IntNum).Value.ToString.Substring(7, 2))
-                    write_Buffer(11) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", IntNum).Value.ToString.Substring(0, 2))
-                    write_Buffer(10) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", IntNum).Value.ToString.Substring(2, 1) & Me.信道表DataGridView.Item("Tx-Freq", IntNum).Value.ToString.Substring(4, 1))
-                    write_Buffer(9) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", IntNum).Value.ToString.Substring(5, 2))
-                    write_Buffer(8) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", IntNum).Value.ToString.Substring(7, 2))
+                    write_Buffer(7) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", Channel_row).Value.ToString.Substring(0, 2))
+                    write_Buffer(6) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", Channel_row).Value.ToString.Substring(2, 1) & Me.信道表DataGridView.Item("Rx-Freq", Channel_row).Value.ToString.Substring(4, 1))
+                    write_Buffer(5) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", Channel_row).Value.ToString.Substring(5, 2))
+                    write_Buffer(4) = ("&H" & Me.信道表DataGridView.Item("Rx-Freq", Channel_row).Value.ToString.Substring(7, 2))
+                    write_Buffer(11) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", Channel_row).Value.ToString.Substring(0, 2))
+                    write_Buffer(10) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", Channel_row).Value.ToString.Substring(2, 1) & Me.信道表DataGridView.Item("Tx-Freq", Channel_row).Value.ToString.Substring(4, 1))
+                    write_Buffer(9) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", Channel_row).Value.ToString.Substring(5, 2))
+                    write_Buffer(8) = ("&H" & Me.信道表DataGridView.Item("Tx-Freq", Channel_row).Value.ToString.Substring(7, 2))
                 End If
             Case "channle_option"
                 write_Buffer(9) = &H1
@@ -121,9 +121,9 @@ Partial Public Class Form1
                 ' The option half of a record sits 8 bytes after its frequency half, so
                 ' subtracting 8 first yields the same row. For example, page 0 at &H18 gives row
                 ' 0.
-                IntNum = RSR232_PAGE_ADD * 16 + (RSR232_ADD - 8) / 16 - 1
+                Channel_row = RSR232_PAGE_ADD * 16 + (RSR232_ADD - 8) / 16 - 1
                 ' For an unused channel, this overwrites the defaults just set in bytes 9 to 11.
-                If "" = 信道表DataGridView.Item("Rx-Freq", IntNum).Value Then
+                If "" = 信道表DataGridView.Item("Rx-Freq", Channel_row).Value Then
                     write_Buffer(4) = &HFF
                     write_Buffer(5) = &HFF
                     write_Buffer(6) = &HFF
@@ -133,7 +133,7 @@ Partial Public Class Form1
                     write_Buffer(10) = &HFF
                     write_Buffer(11) = &HFF
                 Else
-                    Select Case 信道表DataGridView.Item("QTDQT解码", IntNum).Value
+                    Select Case 信道表DataGridView.Item("QTDQT解码", Channel_row).Value
                         Case "OFF"
                             write_Buffer(4) = &HFF
                             write_Buffer(5) = &HFF
@@ -144,45 +144,45 @@ Partial Public Class Form1
                             ' other 5-character text, such as "123.4", gives 34 12. A 4-character
                             ' text such as "67.0" gives 70 06. Text of any other length leaves
                             ' both bytes at 0.
-                            Select Case 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Length
+                            Select Case 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Length
                                 Case 5
-                                    Select Case 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(4, 1)
+                                    Select Case 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(4, 1)
                                         Case "N"
-                                            write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(2, 2)
-                                            write_Buffer(5) = "&H8" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(1, 1)
+                                            write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(2, 2)
+                                            write_Buffer(5) = "&H8" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(1, 1)
                                         Case "I"
-                                            write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(2, 2)
-                                            write_Buffer(5) = "&HC" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(1, 1)
+                                            write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(2, 2)
+                                            write_Buffer(5) = "&HC" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(1, 1)
                                         Case Else
-                                            write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(2, 1) & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(4, 1)
-                                            write_Buffer(5) = "&H" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(0, 2)
+                                            write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(2, 1) & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(4, 1)
+                                            write_Buffer(5) = "&H" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(0, 2)
                                     End Select
                                 Case 4
-                                    write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(1, 1) & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(3, 1)
-                                    write_Buffer(5) = "&H0" & 信道表DataGridView.Item("QTDQT解码", IntNum).Value.ToString.Substring(0, 1)
+                                    write_Buffer(4) = "&H" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(1, 1) & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(3, 1)
+                                    write_Buffer(5) = "&H0" & 信道表DataGridView.Item("QTDQT解码", Channel_row).Value.ToString.Substring(0, 1)
                             End Select
                     End Select
-                    Select Case 信道表DataGridView.Item("QTDQT解码1", IntNum).Value
+                    Select Case 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value
                         Case "OFF"
                             write_Buffer(6) = &HFF
                             write_Buffer(7) = &HFF
                         Case Else
-                            Select Case 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Length
+                            Select Case 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Length
                                 Case 5
-                                    Select Case 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(4, 1)
+                                    Select Case 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(4, 1)
                                         Case "N"
-                                            write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(2, 2)
-                                            write_Buffer(7) = "&H8" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(1, 1)
+                                            write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(2, 2)
+                                            write_Buffer(7) = "&H8" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(1, 1)
                                         Case "I"
-                                            write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(2, 2)
-                                            write_Buffer(7) = "&HC" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(1, 1)
+                                            write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(2, 2)
+                                            write_Buffer(7) = "&HC" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(1, 1)
                                         Case Else
-                                            write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(2, 1) & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(4, 1)
-                                            write_Buffer(7) = "&H" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(0, 2)
+                                            write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(2, 1) & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(4, 1)
+                                            write_Buffer(7) = "&H" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(0, 2)
                                     End Select
                                 Case 4
-                                    write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(1, 1) & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(3, 1)
-                                    write_Buffer(7) = "&H0" & 信道表DataGridView.Item("QTDQT解码1", IntNum).Value.ToString.Substring(0, 1)
+                                    write_Buffer(6) = "&H" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(1, 1) & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(3, 1)
+                                    write_Buffer(7) = "&H0" & 信道表DataGridView.Item("QTDQT解码1", Channel_row).Value.ToString.Substring(0, 1)
                             End Select
                     End Select
                     ' Byte 8 starts as all ones. Bit 0 holds busy lockout, bit 1 the offset and
@@ -190,20 +190,20 @@ Partial Public Class Form1
                     ' the item order must stay the same in both language lists. A value that
                     ' matches neither item leaves its bit set.
                     write_Buffer(8) = &HFF
-                    Select Case 信道表DataGridView.Item("Busy", IntNum).Value
+                    Select Case 信道表DataGridView.Item("Busy", Channel_row).Value
                         Case Me.繁忙禁发.Items(0)
                             write_Buffer(8) = (write_Buffer(8) And &HFE) Or &H0
                         Case Me.繁忙禁发.Items(1)
                             write_Buffer(8) = (write_Buffer(8) And &HFE) Or &H1
                     End Select
-                    ' Offset and bandwidth come from the same row, IntNum, as the busy bit.
-                    Select Case 信道表DataGridView.Item("Freq Offset", IntNum).Value
+                    ' Offset and bandwidth come from the same row, Channel_row, as the busy bit.
+                    Select Case 信道表DataGridView.Item("Freq Offset", Channel_row).Value
                         Case Me.频率偏移.Items(0)
                             write_Buffer(8) = (write_Buffer(8) And &HFD) Or &H0
                         Case Me.频率偏移.Items(1)
                             write_Buffer(8) = (write_Buffer(8) And &HFD) Or &H2
                     End Select
-                    Select Case 信道表DataGridView.Item("W/N", IntNum).Value
+                    Select Case 信道表DataGridView.Item("W/N", Channel_row).Value
                         Case Me.宽窄.Items(0)
                             write_Buffer(8) = (write_Buffer(8) And &HFB) Or &H0
                         Case Me.宽窄.Items(1)
@@ -388,13 +388,13 @@ Partial Public Class Form1
                             ' buttons.
                             Rsr232_read_write_end_BJ = True
                             If Me.语言模式中文ToolStripMenuItem.Checked = True Then
-                                Temp1 = "Check all connections and port settings!!!"
-                                temp2 = "Error"
+                                Msg_text = "Check all connections and port settings!!!"
+                                Msg_title = "Error"
                             Else
-                                Temp1 = "Check all connections and port settings!!!"
-                                temp2 = "Error"
+                                Msg_text = "Check all connections and port settings!!!"
+                                Msg_title = "Error"
                             End If
-                            MsgBox(Temp1, , temp2)
+                            MsgBox(Msg_text, , Msg_title)
                         End If
                     Else
                         Time_js += 1
@@ -413,13 +413,13 @@ Partial Public Class Form1
                         If Jian_duo_show_value < 4 Then
                             Rsr232_read_write_end_BJ = True
                             If Me.语言模式中文ToolStripMenuItem.Checked = True Then
-                                Temp1 = "Check all connections and port settings!!!"
-                                temp2 = "Error"
+                                Msg_text = "Check all connections and port settings!!!"
+                                Msg_title = "Error"
                             Else
-                                Temp1 = "Check all connections and port settings!!!"
-                                temp2 = "Error"
+                                Msg_text = "Check all connections and port settings!!!"
+                                Msg_title = "Error"
                             End If
-                            MsgBox(Temp1, , temp2)
+                            MsgBox(Msg_text, , Msg_title)
                         End If
                     Else
                         Time_js += 1

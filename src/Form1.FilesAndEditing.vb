@@ -13,8 +13,8 @@ Partial Public Class Form1
     Private Sub 界面切换前的数据保存() '界面切换时，暂停写，保存，需要调用的值
         信道表DataGridView.EndEdit()
         '最后选中一个项目的未提交的项目值会丢失
-        wo = 开机提示音ComboBox.Items.IndexOf(开机提示音ComboBox.Text)
-        '将用户选择的开机提示音的当前索引值复制到变量wo中
+        power_tone = 开机提示音ComboBox.Items.IndexOf(开机提示音ComboBox.Text)
+        '将用户选择的开机提示音的当前索引值复制到变量power_tone中
 
         power_save = 省电功能ComboBox.Items.IndexOf(省电功能ComboBox.Text)
         '将用户选择的省电功能选项的当前索引值复制到变量power_save中,为保存做好准备
@@ -38,7 +38,7 @@ Partial Public Class Form1
     End Sub
     Private Sub 界面切换一些值的保存()
         '将开机提示音所存储的数据设置到开机提示音的控件中
-        开机提示音ComboBox.Text = 开机提示音ComboBox.Items(wo)
+        开机提示音ComboBox.Text = 开机提示音ComboBox.Items(power_tone)
 
         '将省电功能所存储的数据设置到省电功能的控件中
         省电功能ComboBox.Text = 省电功能ComboBox.Items(power_save)
@@ -421,32 +421,32 @@ Partial Public Class Form1
         Max_Freq_Text_size = CInt(最大频点TextBox.Text + "00000")
         Dim Min_Freq_Text_size As Integer
         Min_Freq_Text_size = CInt(最小频点TextBox.Text + "00000")
-        Dim StrO As String ' 声明一个变量StrO
-        Dim D As Double
+        Dim Freq_text As String ' 声明一个变量Freq_text
+        Dim Freq_number As Double
         ' Text that is no number, such as "1.2.3", reads as 0 and is marked invalid below.
-        Double.TryParse(CStr(信道表DataGridView.Item(Rx_or_Tx_freq, Kj_add_Rx).Value), D)
+        Double.TryParse(CStr(信道表DataGridView.Item(Rx_or_Tx_freq, Kj_add_Rx).Value), Freq_number)
 
 
-        StrO = Format(D, "0.00000").ToString ' 格式化变量D的值，保留五位小数
+        Freq_text = Format(Freq_number, "0.00000").ToString ' 格式化变量Freq_number的值，保留五位小数
         ' Channel_freq_true is a shared field, so callers must read it straight after this call.
         Channel_freq_true = True
         Dim Freq_original As Integer
         ' A value that does not format to exactly three integer digits and five decimals, such as
         ' 99.5 or 1000, is marked invalid.
-        If 9 <> StrO.Length Then
+        If 9 <> Freq_text.Length Then
             Channel_freq_true = False
         Else
 
             ' Joins the three integer digits and the five decimals into one integer in units of 10
             ' Hz. For example, "438.51200" becomes 43851200.
-            Freq_original = StrO.Substring(0, 3) + StrO.Substring(4, 5)
+            Freq_original = Freq_text.Substring(0, 3) + Freq_text.Substring(4, 5)
         End If
 
-        Dim Freq25K As Integer = 0
+        Dim Freq5K As Integer = 0
         Dim Freq6_25K As Integer = 0
         ' 500 units is a 5 kHz step and 625 units is a 6.25 kHz step. Each line rounds down to its
         ' own grid, so 43851200 gives 43851000 and 43850625.
-        Freq25K = Freq_original - (Freq_original Mod 500)
+        Freq5K = Freq_original - (Freq_original Mod 500)
         Freq6_25K = Freq_original - (Freq_original Mod 625)
         ' The range check uses the unrounded value. Limits in whole megahertz are multiples of
         ' both 500 and 625, so rounding down never takes the value below the minimum.
@@ -454,10 +454,10 @@ Partial Public Class Form1
 
             ' The larger of the two results is the nearest step at or below the input, so 43851200
             ' is stored as 438.51000.
-            If Freq6_25K > Freq25K Then
+            If Freq6_25K > Freq5K Then
                 Freq_original = Freq6_25K
             Else
-                Freq_original = Freq25K
+                Freq_original = Freq5K
 
             End If
             信道表DataGridView.Item(Rx_or_Tx_freq, Kj_add_Rx).Value = Freq_original.ToString.Substring(0, 3) + "." + Freq_original.ToString.Substring(3, 5)

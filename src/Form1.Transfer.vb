@@ -79,27 +79,27 @@ Partial Public Class Form1
 
     Private Sub 写频Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 写频Button.Click
         If 语言模式中文ToolStripMenuItem.Checked = True Then
-            Temp1 = "Write operation to determine the frequency"
-            temp2 = "Write frequency operation prompts box"
+            Msg_text = "Write operation to determine the frequency"
+            Msg_title = "Write frequency operation prompts box"
         Else
-            Temp1 = "OK to write frequency operation,"
-            temp2 = "Write-frequency operation prompts box"
+            Msg_text = "OK to write frequency operation,"
+            Msg_title = "Write-frequency operation prompts box"
         End If
 
-        If MsgBox(Temp1, MsgBoxStyle.YesNo, temp2) = MsgBoxResult.Yes Then
+        If MsgBox(Msg_text, MsgBoxStyle.YesNo, Msg_title) = MsgBoxResult.Yes Then
             Try '捕获串口异常
                 If SerialPort1.IsOpen() = False Then
                     SerialPort1.Open()
                 End If
             Catch ex As Exception
                 If 语言模式中文ToolStripMenuItem.Checked = True Then
-                    Temp1 = "Can not open serial port, check whether the port is occupied by other programs!"
-                    temp2 = "VELVALIA-44 Master"
+                    Msg_text = "Can not open serial port, check whether the port is occupied by other programs!"
+                    Msg_title = "VELVALIA-44 Master"
                 Else
-                    Temp1 = "Can not open serial port, check whether the port is occupied by another program!"
-                    temp2 = "VELVALIA-44 Master"
+                    Msg_text = "Can not open serial port, check whether the port is occupied by another program!"
+                    Msg_title = "VELVALIA-44 Master"
                 End If
-                MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                 Exit Sub
             End Try
             读频Button.Enabled = False
@@ -257,14 +257,14 @@ Partial Public Class Form1
                             SerialPort1.DiscardNull = True
                             SerialPort1.Close()
                             If 语言模式中文ToolStripMenuItem.Checked = True Then
-                                Temp1 = "Read frequency data transfer over."
-                                temp2 = "VELVALIA-44 Master"
+                                Msg_text = "Read frequency data transfer over."
+                                Msg_title = "VELVALIA-44 Master"
                             Else
-                                Temp1 = "Reading-frequency data transmission over."
-                                temp2 = "VELVALIA-44 Master"
+                                Msg_text = "Reading-frequency data transmission over."
+                                Msg_title = "VELVALIA-44 Master"
                             End If
 
-                            MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                            MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                             Rsr232_read_write_end_BJ = True
                             Exit Sub
                         End If
@@ -394,15 +394,15 @@ Partial Public Class Form1
                                     SerialPort1.DiscardNull = True
                                     SerialPort1.Close()
                                     If 语言模式中文ToolStripMenuItem.Checked = True Then
-                                        Temp1 = "Write-frequency data transmission over."
-                                        temp2 = "VELVALIA-44 Master"
+                                        Msg_text = "Write-frequency data transmission over."
+                                        Msg_title = "VELVALIA-44 Master"
 
                                     Else
-                                        Temp1 = "Write-frequency data transmission over."
-                                        temp2 = "VELVALIA-44 Master"
+                                        Msg_text = "Write-frequency data transmission over."
+                                        Msg_title = "VELVALIA-44 Master"
                                     End If
 
-                                    MsgBox(Temp1, MsgBoxStyle.OkOnly, temp2)
+                                    MsgBox(Msg_text, MsgBoxStyle.OkOnly, Msg_title)
                                     Rsr232_read_write_end_BJ = True
                                     Exit Sub
 

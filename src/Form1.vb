@@ -98,9 +98,9 @@ Partial Public Class Form1
     Dim Channel_freq_true As Boolean
     Dim Time_js As Integer = 0
     Dim Jian_duo_value As Integer
-    Dim Temp1 As String
-    Dim temp2 As String
-    Dim wo As Integer
+    Dim Msg_text As String
+    Dim Msg_title As String
+    Dim power_tone As Integer
     Dim power_save As Integer
     Dim busy_save As Integer
     ''' <summary>

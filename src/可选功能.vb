@@ -25,31 +25,31 @@ Public Class 可选功能
         Else
             Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en")
         End If
-        Dim resources2 As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(可选功能))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(可选功能))
 
-        resources2.ApplyResources(Me.GroupBox2, "GroupBox2")
-        resources2.ApplyResources(Me.Label7, "Label7")
+        resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        resources.ApplyResources(Me.Label7, "Label7")
     
-        resources2.ApplyResources(Me.Label6, "Label6")
+        resources.ApplyResources(Me.Label6, "Label6")
 
-        resources2.ApplyResources(Me.Label4, "Label4")
+        resources.ApplyResources(Me.Label4, "Label4")
 
-        resources2.ApplyResources(Me.Label5, "Label5")
+        resources.ApplyResources(Me.Label5, "Label5")
 
-        resources2.ApplyResources(Me.Button1, "Button1")
+        resources.ApplyResources(Me.Button1, "Button1")
      
-        resources2.ApplyResources(Me, "$this")
+        resources.ApplyResources(Me, "$this")
 
-        resources2.ApplyResources(Me.开机提示音ComboBox, "开机提示音ComboBox")
+        resources.ApplyResources(Me.开机提示音ComboBox, "开机提示音ComboBox")
 
-        resources2.ApplyResources(Me.省电功能ComboBox, "省电功能ComboBox")
+        resources.ApplyResources(Me.省电功能ComboBox, "省电功能ComboBox")
 
         ' Items loaded at construction keep the old language, so clear them before adding the
         ' localized strings.
         Me.省电功能ComboBox.Items.Clear()
-        Me.省电功能ComboBox.Items.AddRange(New Object() {resources2.GetString("省电功能ComboBox.Items"), resources2.GetString("省电功能ComboBox.Items1")})
+        Me.省电功能ComboBox.Items.AddRange(New Object() {resources.GetString("省电功能ComboBox.Items"), resources.GetString("省电功能ComboBox.Items1")})
         Me.开机提示音ComboBox.Items.Clear()
-        Me.开机提示音ComboBox.Items.AddRange(New Object() {resources2.GetString("开机提示音ComboBox.Items"), resources2.GetString("开机提示音ComboBox.Items1")})
+        Me.开机提示音ComboBox.Items.AddRange(New Object() {resources.GetString("开机提示音ComboBox.Items"), resources.GetString("开机提示音ComboBox.Items1")})
           
 
         ' Copied only after the lists are rebuilt, since clearing items can reset the shown text.
