@@ -1,6 +1,3 @@
-Imports System.IO.Ports
-Imports System.Threading
-Imports System.Globalization
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

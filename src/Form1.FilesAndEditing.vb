@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Resources
-Imports System.Runtime.InteropServices
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -47,7 +45,6 @@ Partial Public Class Form1
         ' Reads the lines back in the same row order and with the same empty-row test used when
         ' they were written.
         Using sR As New StreamReader("MM")
-            i = 0
             For i = 0 To 15
                 If 信道表DataGridView.Item("Rx-Freq", i).Value <> "" Then
                     信道表DataGridView.Item("Busy", i).Value = 繁忙禁发.Items(sR.ReadLine)
@@ -224,7 +221,6 @@ Partial Public Class Form1
             myStr = OpenFileDialog1.FileName() '读取选中文件的全路径
 
             Dim sR As New StreamReader(myStr)
-            I = 0
             ' Reads the layout written by the save handlers: 7 lines per channel for rows 0 to 15,
             ' then the options.
             Do Until I > 15
@@ -265,7 +261,6 @@ Partial Public Class Form1
             Dim sW As New StreamWriter(myStr)
 
 
-            I = 0
             ' The file layout is 7 lines for each of the 16 channels, then 7 option lines, 119
             ' lines in all. The open handler reads them in exactly this order, and 另存为 must write
             ' the same layout.
@@ -306,7 +301,6 @@ Partial Public Class Form1
             Dim sW As New StreamWriter(myStr)
 
 
-            I = 0
             For I = 0 To 15
 
                 sW.WriteLine(信道表DataGridView.Item("Rx-Freq", I).Value)
@@ -427,7 +421,7 @@ Partial Public Class Form1
         Double.TryParse(CStr(信道表DataGridView.Item(Rx_or_Tx_freq, Kj_add_Rx).Value), Freq_number)
 
 
-        Freq_text = Format(Freq_number, "0.00000").ToString ' 格式化变量Freq_number的值，保留五位小数
+        Freq_text = Format(Freq_number, "0.00000") ' 格式化变量Freq_number的值，保留五位小数
         ' Channel_freq_true is a shared field, so callers must read it straight after this call.
         Channel_freq_true = True
         Dim Freq_original As Integer
@@ -474,9 +468,7 @@ Partial Public Class Form1
         ' Columns 0 and 1 are the receive and transmit frequencies, and only these get the key
         ' filter.
         If 信道表DataGridView.CurrentCell.ColumnIndex < 2 Then
-            Dim tbBox As New DataGridViewTextBoxEditingControl
-            tbBox = CType(e.Control, DataGridViewTextBoxEditingControl)
-            tbBox = e.Control
+            Dim tbBox As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
             RemoveHandler tbBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler tbBox.KeyPress, AddressOf Cells_KeyPress
         End If

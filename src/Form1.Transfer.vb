@@ -298,7 +298,7 @@ Partial Public Class Form1
                             ' address byte 0x20 give channel 2, and address 0x28 gives the options
                             ' of the same channel. Channel 0 is ignored by both show routines.
                             If Rsr232_buffe(2) Mod 16 = 0 Then
-                                Channel_count = Rsr232_buffe(1) * CInt(16) + Rsr232_buffe(2) / CInt(16)
+                                Channel_count = Rsr232_buffe(1) * 16 + Rsr232_buffe(2) / 16
                                 ' 0xFF in the first frequency byte marks an empty channel. The
                                 ' flag stays set, so the option block that follows is skipped;
                                 ' this relies on each frequency block arriving before its option
@@ -310,7 +310,7 @@ Partial Public Class Form1
                                     Me.Invoke(New Action(Of Object, Object)(AddressOf Channel_f_show), Rsr232_buffe, Channel_count)
                                 End If
                             Else
-                                Channel_count = Rsr232_buffe(1) * CInt(16) + (Rsr232_buffe(2) - 8) / CInt(16)
+                                Channel_count = Rsr232_buffe(1) * 16 + (Rsr232_buffe(2) - 8) / 16
 
                                 If Channel_Fkong_bj = False Then
                                     Me.Invoke(New Action(Of Object, Object)(AddressOf Channle_f_option_show), Rsr232_buffe, Channel_count)
@@ -447,18 +447,18 @@ Partial Public Class Form1
 
         '以下处理Rx Freq
 
-        Channel_rx_show = Bcd_buffe.ToString.Substring(6, 2) & Bcd_buffe.ToString.Substring(4, 2) & Bcd_buffe.ToString.Substring(2, 2) & Bcd_buffe.ToString.Substring(0, 2)
+        Channel_rx_show = Bcd_buffe.Substring(6, 2) & Bcd_buffe.Substring(4, 2) & Bcd_buffe.Substring(2, 2) & Bcd_buffe.Substring(0, 2)
 
         ' The four receive bytes are stored lowest first and are reversed above. Example: bytes 00
         ' 25 45 43 give "43452500", shown as "434.52500".
-        Channel_rx_show = Channel_rx_show.ToString.Substring(0, 3) & "." & Channel_rx_show.ToString.Substring(3, 5)
+        Channel_rx_show = Channel_rx_show.Substring(0, 3) & "." & Channel_rx_show.Substring(3, 5)
 
         '以下处理Tx Freq
 
-        Channel_tx_show = Bcd_buffe.ToString.Substring(14, 2) & Bcd_buffe.ToString.Substring(12, 2) & Bcd_buffe.ToString.Substring(10, 2) & Bcd_buffe.ToString.Substring(8, 2)
+        Channel_tx_show = Bcd_buffe.Substring(14, 2) & Bcd_buffe.Substring(12, 2) & Bcd_buffe.Substring(10, 2) & Bcd_buffe.Substring(8, 2)
 
         ' The transmit frequency is built the same way from bytes 8 to 11.
-        Channel_tx_show = Channel_tx_show.ToString.Substring(0, 3) & "." & Channel_tx_show.ToString.Substring(3, 5)
+        Channel_tx_show = Channel_tx_show.Substring(0, 3) & "." & Channel_tx_show.Substring(3, 5)
 
 
         信道表DataGridView.Item("Rx-Freq", Channel_count_show).Value = Channel_rx_show
