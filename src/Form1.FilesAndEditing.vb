@@ -383,15 +383,15 @@ Partial Public Class Form1
             If "" <> 信道表DataGridView.Item("Rx-Freq", kj_add_Rx).Value Then
                 '把表格里面单元格里的频率值，再处理一次，中间，为空时，表格会出现一次界面切换，相当于2次数值处理，所以频率为空时不处理
                 Input_Freq_culi("Rx-Freq")
-                If False = Channel_freq_true And 0 = 信道表DataGridView.CurrentCell.ColumnIndex Then
+                If False = Channel_freq_true And 接收频率.Index = 信道表DataGridView.CurrentCell.ColumnIndex Then
                     MsgBox("In the receiving frequency and transmitting frequency enter multiple 5K and 6.25K, and between the maximum and minimum")
                     Sub_Channel_reset("Clear Channel first")
                 End If
             End If
 
-            ' Column 2 is the decode column. Its value is mirrored into QTDQT解码1 so both tone
+            ' A value edited in the decode column is mirrored into QTDQT解码1 so both tone
             ' columns hold the same code.
-            If 2 = 信道表DataGridView.CurrentCell.ColumnIndex Then '2都表示当前所在的列是QTDQT直流码的那一列,控制一个列都相同的值
+            If QTDQT解码.Index = 信道表DataGridView.CurrentCell.ColumnIndex Then '表示当前所在的列是QTDQT直流码的那一列,控制一个列都相同的值
                 信道表DataGridView.Item("QTDQT解码1", kj_add_Rx).Value = 信道表DataGridView.Item("QTDQT解码", kj_add_Rx).Value
             End If
         End If
@@ -467,7 +467,7 @@ Partial Public Class Form1
     Private Sub 信道表DataGridView_EditingControlShowing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles 信道表DataGridView.EditingControlShowing
         ' Columns 0 and 1 are the receive and transmit frequencies, and only these get the key
         ' filter.
-        If 信道表DataGridView.CurrentCell.ColumnIndex < 2 Then
+        If 信道表DataGridView.CurrentCell.ColumnIndex <= 发射频率.Index Then
             Dim tbBox As DataGridViewTextBoxEditingControl = CType(e.Control, DataGridViewTextBoxEditingControl)
             RemoveHandler tbBox.KeyPress, AddressOf Cells_KeyPress
             AddHandler tbBox.KeyPress, AddressOf Cells_KeyPress
@@ -493,7 +493,7 @@ Partial Public Class Form1
         ' A row with no receive frequency can only be started from column 0, so editing is moved
         ' there.
         If "" = 信道表DataGridView.Item("Rx-Freq", kj_add_Rx).Value Then '选中要编辑的对象 只能编辑第一个单元格
-            信道表DataGridView.CurrentCell = 信道表DataGridView.Rows(kj_add_Rx).Cells(0)
+            信道表DataGridView.CurrentCell = 信道表DataGridView.Rows(kj_add_Rx).Cells(接收频率.Index)
             信道表DataGridView.BeginEdit(True) '开始编辑
         End If
     End Sub
