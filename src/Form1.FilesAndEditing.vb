@@ -422,7 +422,7 @@ Partial Public Class Form1
 
 
         Freq_text = Format(Freq_number, "0.00000") ' 格式化变量Freq_number的值，保留五位小数
-        ' Channel_freq_true is a shared field, so callers must read it straight after this call.
+        ' Channel_freq_true is a field of the form, so callers must read it straight after this call.
         Channel_freq_true = True
         Dim Freq_original As Integer
         ' A value that does not format to exactly three integer digits and five decimals, such as

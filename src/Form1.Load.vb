@@ -27,8 +27,8 @@ Partial Public Class Form1
         Timer1.Enabled = True
 
         ' Me.Text is appended to rather than replaced, so running this again would add a second
-        ' bracket. The title is built only once, at load; later changes to the model or range
-        ' boxes do not update it. Example: "Title    [ Model   400 - 470 MHz  ]".
+        ' bracket. Choosing another model rebuilds it; a range changed alone does not show in it.
+        ' Example: "Title    [ Model   400 - 470 MHz  ]".
         Me.Text = Me.Text + "    [ " + Me.机型选择ComboBox.Text + "   " + Me.最小频点TextBox.Text + " - " + Me.最大频点TextBox.Text + " MHz  ]"
 
     End Sub

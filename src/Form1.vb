@@ -72,24 +72,14 @@ Partial Public Class Form1
     Dim Rsr232_com As Byte
     Dim Rsr232_status As Integer = 0
     ''' <summary>
-    ''' This counter starts at 1, not 0. Code that resets it must pick the same starting value.
+    ''' The last index of the next expected reply, one less than its length in bytes.
     ''' </summary>
     Dim Rsr232_read_js As Integer = 1
-    ''' <summary>
-    ''' The array is declared without a size, so it stays Nothing until something assigns it.
-    ''' Reading it first gives a NullReferenceException.
-    ''' </summary>
     Dim Rsr232_read_buffe_show() As Byte
     Dim Channel_count_show As Integer
     Dim Channel_count As Integer
     Dim Channel_Fkong_bj As Boolean
-    ''' <summary>
-    ''' String fields without an initializer start as Nothing.
-    ''' </summary>
     Dim Qtdqt_show As String
-    ''' <summary>
-    ''' This flag starts True, while the other flags here start False.
-    ''' </summary>
     Dim Channel_show_true As Boolean = True
     Dim Return_set_option As String
     Dim Jian_duo_show_value As Integer = 0
