@@ -1,6 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     Public Sub Option_show(ByVal Rsr232_read_buffe)
         ' Byte 4 is a bit field. Bit 0 selects the power-on tone item, and a set bit selects item
         ' 1.

@@ -1,6 +1,4 @@
 Partial Class Form1
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents 文件FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 编辑OToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

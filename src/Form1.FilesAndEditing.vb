@@ -1,7 +1,5 @@
 Imports System.IO
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
 
 #Region "界面切换操作"
 

@@ -1,6 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Fixes the channel table at sixteen rows, disables the frequency range boxes and Cancel, and
     ''' sets the default port and language before the window is shown.
