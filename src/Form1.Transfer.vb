@@ -518,32 +518,32 @@ Partial Public Class Form1
     ''' The first argument is the hex text of the low byte and the second is that of the high byte.
     ''' The result is also stored in Qtdqt_show, which the callers read.
     ''' </summary>
-    Public Function Qtdqt_show_cul(ByVal Qtdqt_show_buffe, ByVal Qtdqt_show_buffe_1)
-        Dim Qtdqt_show_buffe_2 As String
+    Public Function Qtdqt_show_cul(ByVal Low_hex, ByVal High_hex)
+        Dim High_nibble As String
 
         ' Hex gives one character for values below 16, so both are padded to two before characters
         ' are picked by position.
-        If Qtdqt_show_buffe_1.ToString.Length = 1 Then
-            Qtdqt_show_buffe_1 = "0" & Qtdqt_show_buffe_1
+        If High_hex.ToString.Length = 1 Then
+            High_hex = "0" & High_hex
         End If
-        If Qtdqt_show_buffe.ToString.Length = 1 Then
-            Qtdqt_show_buffe = "0" & Qtdqt_show_buffe
+        If Low_hex.ToString.Length = 1 Then
+            Low_hex = "0" & Low_hex
         End If
 
-        Qtdqt_show_buffe_2 = Qtdqt_show_buffe_1.ToString.Substring(0, 1)
+        High_nibble = High_hex.ToString.Substring(0, 1)
 
         ' A high byte starting with 8 or C gives a code starting with D and ending in N or I.
         ' Example: low 0x23 and high 0x80 give "D023N". Any other value is shown with one decimal
         ' place: low 0x85 and high 0x08 give "88.5".
-        Select Case Qtdqt_show_buffe_2
+        Select Case High_nibble
             Case "8"
-                Qtdqt_show = "D" & Qtdqt_show_buffe_1.ToString.Substring(1, 1) & Qtdqt_show_buffe & "N"
+                Qtdqt_show = "D" & High_hex.ToString.Substring(1, 1) & Low_hex & "N"
 
             Case "C"
-                Qtdqt_show = "D" & Qtdqt_show_buffe_1.ToString.Substring(1, 1) & Qtdqt_show_buffe & "I"
+                Qtdqt_show = "D" & High_hex.ToString.Substring(1, 1) & Low_hex & "I"
             Case Else
-                Qtdqt_show_buffe_1 = CInt(Qtdqt_show_buffe_1).ToString
-                Qtdqt_show = Qtdqt_show_buffe_1 & Qtdqt_show_buffe.ToString.Substring(0, 1) & "." & Qtdqt_show_buffe.ToString.Substring(1, 1)
+                High_hex = CInt(High_hex).ToString
+                Qtdqt_show = High_hex & Low_hex.ToString.Substring(0, 1) & "." & Low_hex.ToString.Substring(1, 1)
         End Select
         Return Qtdqt_show
 
